@@ -4,8 +4,6 @@ Imports System.Text 'StringBuilder
 Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
-    Public Delegate Sub settextcallback([text] As String)
-    Public Delegate Sub stepPBTotal(ByVal i As Integer)
 
     'Lists Timer Update
     Private Sub TimerEta_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerEta.Tick

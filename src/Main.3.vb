@@ -42,6 +42,30 @@ Partial Public Class Main
     ' Arrays END -------------------------------------
     Dim lngSizeofSource As Long
     Dim lngSizeofDest As Long
+    Dim intP As Integer     ' number of jobs started, the next free slot in proc
+    Dim proc(7) As Process  ' the running jobs, one for each link lnk1 to lnk8
+    Dim intRR As Integer    ' number of the next job script RoboCopRoboCopy_JOB_n.bat
+    Dim strRobosRunning(7) As String    ' file names of the job scripts written
+    Dim boolSandD As Boolean    ' both source and destination chosen
+    Dim boolRClickSource As Boolean ' source typed in through the right click menu
+    Dim boolRclickDest As Boolean   ' destination typed in through the right click menu
+    Dim boolUptrue As Boolean   ' options hidden
+    Dim strRobobuild As String  ' the robocopy command line
+    Dim intRetries As Integer
+    Dim intWait As Integer
+    Dim strRetry As String
+    Dim strWait As String
+    Dim boolXo As Boolean
+    Dim boolE As Boolean
+    Dim boolVerabose As Boolean
+    Dim boolETA As Boolean
+
+    ' user32 window calls that dock the job windows
+    Private Declare Function SetParent Lib "user32" (ByVal hWndChild As IntPtr, ByVal hWndNewParent As IntPtr) As IntPtr
+    Private Declare Function GetDesktopWindow Lib "user32" () As IntPtr
+    Private Declare Function ShowWindow Lib "user32" (ByVal hWnd As IntPtr, ByVal nCmdShow As Integer) As Boolean
+    Private Declare Function SendMessage Lib "user32" (ByVal hWnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+    Const SC_MAXIMIZE As Integer = &HF030
 #End Region
 
 

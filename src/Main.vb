@@ -31,7 +31,7 @@ Partial Public Class Main
     Friend WithEvents lnk3 As System.Windows.Forms.LinkLabel
     Friend WithEvents btnHelp As System.Windows.Forms.Button
 
-    Private Sub Main_Load(sender As Object, e As EventArgs)
+    Private Sub Main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' File setup and command-line handling run only when the registry settings were read.
             ' The label resets below always run.
@@ -96,7 +96,7 @@ Partial Public Class Main
         lblEta.Text = ""
         ModuleMain.intAFC = 0
     End Sub
-    Private Sub FormClosing(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub FormClosing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles MyBase.FormClosing
         Dim bool As Boolean = False
 
         ' Any job started from this window that is still running blocks the quiet close. Only the
