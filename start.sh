@@ -1,0 +1,12 @@
+#!/usr/bin/env bash
+# Starts RoboCop RoboCopy with the stand-ins of stubs/:   ./start.sh [-s folder | -d folder]
+# The program is built into work/app and runs there, its working folder, where the
+# c:\temp\RoboCopRoboCopy paths become file names; under Xvfb when there is no display.
+set -e
+cd "$(dirname "$0")"
+app=$PWD/work/app
+dotnet build src -nologo -v q -o "$app"
+. stubs/env.sh "$app"
+cd "$app"
+[ -n "$DISPLAY" ] || xvfb=(xvfb-run -a -s "-screen 0 1280x1024x24")
+"${xvfb[@]}" mono RoboCopRoboCopy.exe "$@"

@@ -1,0 +1,15 @@
+# Sourced by the start and test commands: sets up the stand-ins of stubs/ for the program.
+#   . stubs/env.sh PROGRAM_FOLDER
+# Builds libuser32.so, puts stubs/ on PATH and the library where Mono finds it, sets LANG,
+# starts the update site (reached through http_proxy) and the job script launcher, and ends
+# both when the shell that sourced this exits.
+stubs=$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)
+mkdir -p "$stubs/build"
+[ "$stubs/build/libuser32.so" -nt "$stubs/user32.c" ] || gcc -shared -fPIC -o "$stubs/build/libuser32.so" "$stubs/user32.c"
+export PATH="$stubs:$PATH" LD_LIBRARY_PATH="$stubs/build${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}" LANG=en_US.UTF-8
+coproc SITE { exec python3 "$stubs/update-site" 0 "${UPDATE_PAGES:-$stubs/pages}"; }
+read -r port <&"${SITE[0]}"
+export http_proxy="http://127.0.0.1:$port/"
+"$stubs/batlaunch" "$1" &
+launcher=$!
+trap 'kill $SITE_PID $launcher 2>/dev/null' EXIT

@@ -1,0 +1,135 @@
+Imports System.Reflection
+Imports System.Threading
+Imports Microsoft.VisualBasic.ApplicationServices
+Imports RoboCop_RoboCopy
+
+''' <summary>
+''' Runs the tests on one thread with a message loop, as the program runs: the default forms of
+''' My.Forms belong to the thread that made them. Dialogs that the program shows (message boxes,
+''' InputBox, folder browser) are answered from a queue of replies, and each one is recorded.
+''' </summary>
+Public Module UI
+    Private pump As Control
+    Private ReadOnly replies As New Queue(Of String())
+    Private ReadOnly seen As New List(Of Form)
+    ''' <summary>Title and text of every dialog answered, in order.</summary>
+    Public ReadOnly Dialogs As New List(Of String)
+    ''' <summary>The working folder of the run, where the c:\temp\RoboCopRoboCopy files land.</summary>
+    Public ReadOnly WorkFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "robocop-tests-" & Process.GetCurrentProcess().Id)
+
+    ''' <summary>Runs body on the UI thread and hands back its failure.</summary>
+    Sub Run(body As Action)
+        If pump Is Nothing Then Start()
+        Dim failure As Exception = Nothing
+        pump.Invoke(Sub()
+                        Try
+                            body()
+                        Catch ex As Exception
+                            failure = ex
+                        End Try
+                    End Sub)
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    Private Sub Start()
+        Dim ready As New ManualResetEvent(False)
+        Dim t As New Thread(Sub()
+                                IO.Directory.CreateDirectory(WorkFolder)
+                                Environment.CurrentDirectory = WorkFolder
+                                ' The program's own assembly information, as when RoboCopRoboCopy.exe is started
+                                ' itself rather than through the test runner.
+                                GetType(ApplicationBase).GetField("m_AssemblyInfo", BindingFlags.NonPublic Or BindingFlags.Instance).
+                                    SetValue(Global.RoboCop_RoboCopy.My.MyProject.Application, New AssemblyInfo(GetType(Main).Assembly))
+                                pump = New Control()
+                                pump.CreateControl()
+                                Dim answerer As New System.Windows.Forms.Timer With {.Interval = 250}
+                                AddHandler answerer.Tick, AddressOf Answer
+                                answerer.Start()
+                                ready.Set()
+                                Application.Run()
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
+        t.Start()
+        ready.WaitOne()
+        ' the message loop ends with the run, not aborted in the middle of a paint
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
+                                                           pump.BeginInvoke(New Action(AddressOf Application.ExitThread))
+                                                           t.Join(5000)
+                                                       End Sub
+    End Sub
+
+    ''' <summary>Queues the reply to the next dialog: the button to press, and text to type first.</summary>
+    Sub Reply(button As String, Optional text As String = Nothing)
+        replies.Enqueue({button, text})
+    End Sub
+
+    ' A dialog is answered on the tick after it was first seen, so it stays open a moment as
+    ' for a person. Without a queued reply it gets No, Cancel or OK.
+    Private Sub Answer(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Modal OrElse f.IsDisposed Then Continue For
+            If Not seen.Contains(f) Then
+                seen.Add(f)
+                Continue For
+            End If
+            seen.Remove(f)
+            Dim reply = If(replies.Count > 0, replies.Dequeue(), {Nothing, Nothing})
+            Dim message = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Dialogs.Add(f.Text & ": " & If(message IsNot Nothing, message.GetValue(f), ""))
+            If message IsNot Nothing Then
+                Dim buttons = CType(f.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Button())
+                Dim choice = buttons.FirstOrDefault(Function(b) b IsNot Nothing AndAlso b.Text.Replace("&", "") = If(reply(0), ""))
+                If choice Is Nothing Then choice = buttons.Last(Function(b) b IsNot Nothing)
+                f.DialogResult = choice.DialogResult
+            Else
+                Dim controls = AllControls(f)
+                If reply(1) IsNot Nothing Then controls.OfType(Of TextBox)().First().Text = reply(1)
+                Dim choice = controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = If(reply(0), "OK"))
+                If choice Is Nothing Then choice = controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Cancel")
+                choice.PerformClick()
+            End If
+        Next
+    End Sub
+
+    Private Function AllControls(parent As Control) As List(Of Control)
+        Dim all As New List(Of Control)
+        For Each c As Control In parent.Controls
+            all.Add(c)
+            all.AddRange(AllControls(c))
+        Next
+        Return all
+    End Function
+
+    ''' <summary>The program's main form: its default instance, as the program's code reaches it.</summary>
+    Function MainForm() As Main
+        Return Global.RoboCop_RoboCopy.My.MyProject.Forms.Main
+    End Function
+
+    ''' <summary>Lets the message loop run until condition holds or the time is up.</summary>
+    Function WaitFor(condition As Func(Of Boolean), Optional seconds As Double = 15) As Boolean
+        Dim until = Now.AddSeconds(seconds)
+        Do Until condition()
+            If Now > until Then Return False
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+        Return True
+    End Function
+
+    ''' <summary>Forgets the forms and module state of the previous test, as at a new start.</summary>
+    Sub Fresh()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+        Global.RoboCop_RoboCopy.My.MyProject.Forms.Main = Nothing
+        Global.RoboCop_RoboCopy.My.MyProject.Forms.FileList = Nothing
+        Global.RoboCop_RoboCopy.My.MyProject.Forms.OptionsHelp = Nothing
+        Global.RoboCop_RoboCopy.My.MyProject.Forms.UpdateCheck = Nothing
+        Global.RoboCop_RoboCopy.My.MyProject.Forms.AboutBox1 = Nothing
+        strSource = Nothing : strDest = Nothing : boolSource = False : boolDest = False
+        boolStart_Time_Force = True : start_Time = Nothing : stop_Time = Nothing
+        boolFilelistautoscrool = True : boolFromOptions = False
+        replies.Clear() : Dialogs.Clear()
+    End Sub
+End Module
