@@ -68,7 +68,7 @@ Public Class FileList
             'Set File path variable
             Dim strSelFile As String = strSplitFileList(intSplitCount)
             'find last instance of "\" & cut off the file name after it
-            Dim pos As Integer = InStrRev(strSelFile, "\")
+            Dim pos As Integer = InStrRev(strSelFile, IO.Path.DirectorySeparatorChar)
             ' RSet cuts the path to its first pos characters, keeping the trailing backslash, so
             ' "C:\a\b.txt" gives pos 5 and "C:\a\".
             Dim strSelDir As String = RSet(strSelFile, pos)

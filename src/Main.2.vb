@@ -239,7 +239,7 @@ Partial Public Class Main
             If PanelOptionsPic.Visible = False Then PanelOptionsPic.Visible = True
             ' The delete only runs after a successful read, so a file that fails to parse stays in
             ' place.
-            My.Computer.FileSystem.DeleteFile("C:\temp\RoboCopRoboCopy\source.ini")
+            My.Computer.FileSystem.DeleteFile("c:\temp\RoboCopRoboCopy\source.ini")
         Catch ex As Exception
         End Try
     End Sub
@@ -266,7 +266,7 @@ Partial Public Class Main
             End Using
             If PannelOptions.Visible = False Then PannelOptions.Visible = True
             If PanelOptionsPic.Visible = False Then PanelOptionsPic.Visible = True
-            My.Computer.FileSystem.DeleteFile("C:\temp\RoboCopRoboCopy\dest.ini")
+            My.Computer.FileSystem.DeleteFile("c:\temp\RoboCopRoboCopy\dest.ini")
         Catch ex As Exception
         End Try
     End Sub
@@ -478,13 +478,13 @@ Partial Public Class Main
             bat.WriteLine("set strArg2=%2")
             bat.WriteLine("set strSource=")
             bat.WriteLine("set strDest=")
-            bat.WriteLine("TASKLIST /v /FI " + Chr(34) + "WINDOWTITLE eq RoboRC" + Chr(34) + ">c:\temp\robocoprobocopy\pid.ini")
+            bat.WriteLine("TASKLIST /v /FI " + Chr(34) + "WINDOWTITLE eq RoboRC" + Chr(34) + ">c:\temp\RoboCopRoboCopy\pid.ini")
             ' skip=3 passes over the blank line, column header and separator that TASKLIST prints,
             ' and the second space-delimited token is the PID column. The title RoboRC set above
             ' is what makes the window-title filter match this script's own console.
-            bat.WriteLine("for /f " + Chr(34) + "tokens=1,2,3 skip=3 delims= " + Chr(34) + " %%A in (c:\temp\robocoprobocopy\pid.ini) do (set intPid=%%B)")
+            bat.WriteLine("for /f " + Chr(34) + "tokens=1,2,3 skip=3 delims= " + Chr(34) + " %%A in (c:\temp\RoboCopRoboCopy\pid.ini) do (set intPid=%%B)")
             ' Overwrites the TASKLIST dump with a single PID=n line, the form ReaderPID parses.
-            bat.WriteLine("echo PID=%intPid%>c:\temp\robocoprobocopy\pid.ini")
+            bat.WriteLine("echo PID=%intPid%>c:\temp\RoboCopRoboCopy\pid.ini")
             bat.WriteLine("echo PID=%intPid% c:\temp\RoboCopRoboCopy\pid.ini")
             ' An argument of 1 selects the source branch. Any other value, including none, goes to
             ' the destination branch.

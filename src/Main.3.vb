@@ -37,8 +37,8 @@ Partial Public Class Main
     ' 2. Arrays used in FSWSource_change which syncs the dir and then shows the titlebar can be seen
     ' 3. Arrays used in BWGetSourceGetdest complete which changes the title bar and fsw path and sources.
     '
-    Dim strSourcearr() As String
-    Dim strDestarr() As String
+    Dim strSourcearr(7) As String
+    Dim strDestarr(7) As String
     ' Arrays END -------------------------------------
     Dim lngSizeofSource As Long
     Dim lngSizeofDest As Long
@@ -576,14 +576,14 @@ Partial Public Class Main
     Private Sub TimerRC_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerRC.Tick
 
         ' note: might as well make it just look for existence of the file and it wouldn't have to use dir's etc... WOOT
-        If My.Computer.FileSystem.FileExists("C:\temp\RoboCopRoboCopy\source.ini") = True Then
+        If My.Computer.FileSystem.FileExists("c:\temp\RoboCopRoboCopy\source.ini") = True Then
             If Me.BWGetSourceGetDest.IsBusy <> True Then
                 strGsGd = "SOURCE"
                 Me.BWGetSourceGetDest.RunWorkerAsync()
             End If
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\temp\RoboCopRoboCopy\dest.ini") = True Then
+        If My.Computer.FileSystem.FileExists("c:\temp\RoboCopRoboCopy\dest.ini") = True Then
             ' If both ini files exist, the source request wins this tick because the worker was
             ' just started. The destination is picked up on a later tick.
             If Me.BWGetSourceGetDest.IsBusy <> True Then

@@ -91,20 +91,20 @@ Public Class OptionsHelp
         AboutBox1.Show()
     End Sub
 
-    Private Sub UpdateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateToolStripMenuItem.Click
+    Private Sub UpdateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateToolStripMenuItem.Click, CheckForAnUpdateToolStripMenuItem.Click
 
         UpdateCheck.Show()
 
     End Sub
 
-    Private Sub RobocopRobocopyForumToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RobocopRobocopyForumToolStripMenuItem.Click
+    Private Sub RobocopRobocopyForumToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RobocopRobocopyForumToolStripMenuItem.Click, VisitHttpcybetorweeblycomaToolStripMenuItem.Click
 
         Dim sWebLink As String = "http://vendor.example/app-and-development-forum.html#/20130104/robocop-robocopy-2204979/"
         Shell("explorer.exe " & sWebLink, AppWinStyle.NormalFocus)
 
     End Sub
 
-    Private Sub LaunchTheWebsiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LaunchTheWebsiteToolStripMenuItem.Click
+    Private Sub LaunchTheWebsiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LaunchTheWebsiteToolStripMenuItem.Click, VistCybetorweeblycomToolStripMenuItem.Click
 
         Dim sWebLink As String = "http://vendor.example/"
         Shell("explorer.exe " & sWebLink, AppWinStyle.NormalFocus)
