@@ -466,7 +466,7 @@ Partial Public Class Main
         If Me.lblDirSize1.InvokeRequired Then
             Dim d As New settextcallback(AddressOf SetText_lbDirSize1)
 
-            Me.Invoke(d, New Object() {[text]})
+            Me.lblDirSize1.Invoke(d, New Object() {[text]})
         Else
             Me.lblDirSize1.Text = [text]
         End If
@@ -484,7 +484,7 @@ Partial Public Class Main
         If Me.lblDirDiff.InvokeRequired Then
             Dim d As New settextcallback(AddressOf SetText_lblDirDiff)
 
-            Me.Invoke(d, New Object() {[text]})
+            Me.lblDirDiff.Invoke(d, New Object() {[text]})
         Else
             Me.lblDirDiff.Text = [text]
         End If
@@ -493,7 +493,7 @@ Partial Public Class Main
         If Me.lblDirSize2.InvokeRequired Then
             Dim d As New settextcallback(AddressOf SetText_lblDirSize2)
 
-            Me.Invoke(d, New Object() {[text]})
+            Me.lblDirSize2.Invoke(d, New Object() {[text]})
         Else
             Me.lblDirSize2.Text = [text]
         End If
@@ -502,7 +502,7 @@ Partial Public Class Main
         If Me.lblDifPercentage.InvokeRequired Then
             Dim d As New settextcallback(AddressOf SetText_lblDifPercentage)
 
-            Me.Invoke(d, New Object() {[text]})
+            Me.lblDifPercentage.Invoke(d, New Object() {[text]})
         Else
             ' The FileList mirror is updated only on the UI thread branch. Calls from a worker
             ' thread reach it after Invoke re-enters this method.
