@@ -11,11 +11,14 @@ Imports RoboCop_RoboCopy
 Public Module UI
     Private pump As Control
     Private ReadOnly replies As New Queue(Of String())
-    Private ReadOnly seen As New List(Of Form)
+    Private ReadOnly seen As New List(Of Form), answered As New HashSet(Of Form)
     ''' <summary>Title and text of every dialog answered, in order.</summary>
     Public ReadOnly Dialogs As New List(Of String)
     ''' <summary>The working folder of the run, where the c:\temp\RoboCopRoboCopy files land.</summary>
     Public ReadOnly WorkFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "robocop-tests-" & Process.GetCurrentProcess().Id)
+
+    ''' <summary>The file where stubs/explorer.exe notes each path or address it was handed.</summary>
+    Public ReadOnly Explorer As String = IO.Path.Combine(WorkFolder, "explorer.log")
 
     ''' <summary>Runs body on the UI thread and hands back its failure.</summary>
     Sub Run(body As Action)
@@ -40,6 +43,8 @@ Public Module UI
                                 ' itself rather than through the test runner.
                                 GetType(ApplicationBase).GetField("m_AssemblyInfo", BindingFlags.NonPublic Or BindingFlags.Instance).
                                     SetValue(Global.RoboCop_RoboCopy.My.MyProject.Application, New AssemblyInfo(GetType(Main).Assembly))
+                                ' stubs/explorer.exe notes here what it was handed
+                                Environment.SetEnvironmentVariable("EXPLORER_LOG", Explorer)
                                 pump = New Control()
                                 pump.CreateControl()
                                 Dim answerer As New System.Windows.Forms.Timer With {.Interval = 250}
@@ -67,13 +72,14 @@ Public Module UI
     ' A dialog is answered on the tick after it was first seen, so it stays open a moment as
     ' for a person. Without a queued reply it gets No, Cancel or OK.
     Private Sub Answer(sender As Object, e As EventArgs)
+        answered.RemoveWhere(Function(f) Not f.Visible) ' a closed dialog may be shown again
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Not f.Modal OrElse f.IsDisposed Then Continue For
+            If Not f.Modal OrElse answered.Contains(f) Then Continue For
             If Not seen.Contains(f) Then
                 seen.Add(f)
                 Continue For
             End If
-            seen.Remove(f)
+            answered.Add(f)
             Dim reply = If(replies.Count > 0, replies.Dequeue(), {Nothing, Nothing})
             Dim message = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Dialogs.Add(f.Text & ": " & If(message IsNot Nothing, message.GetValue(f), ""))
@@ -81,7 +87,7 @@ Public Module UI
                 Dim buttons = CType(f.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Button())
                 Dim choice = buttons.FirstOrDefault(Function(b) b IsNot Nothing AndAlso b.Text.Replace("&", "") = If(reply(0), ""))
                 If choice Is Nothing Then choice = buttons.Last(Function(b) b IsNot Nothing)
-                f.DialogResult = choice.DialogResult
+                choice.PerformClick()
             Else
                 Dim controls = AllControls(f)
                 If reply(1) IsNot Nothing Then controls.OfType(Of TextBox)().First().Text = reply(1)
@@ -117,6 +123,47 @@ Public Module UI
         Return True
     End Function
 
+    ''' <summary>Picks a folder in the folder dialog that choose opens.</summary>
+    Sub Pick(dialog As FolderBrowserDialog, folder As String, choose As Action)
+        dialog.SelectedPath = folder
+        Reply("OK")
+        choose()
+    End Sub
+
+    ''' <summary>Chooses the folders, builds the script and runs it, then waits for the copy.</summary>
+    Sub RunJob(m As Main, source As String, dest As String)
+        Pick(m.FBDSource, source, AddressOf m.SelectSourceDirectory)
+        Pick(m.FBDDestination, dest, AddressOf m.SelectDestinationDirectory)
+        Reply("Yes")
+        m.btnStartobocopy.PerformClick()
+        Assert.True(WaitFor(Function() IO.Directory.GetFiles(dest).Length = IO.Directory.GetFiles(source).Length), String.Join(vbLf, Dialogs))
+    End Sub
+
+    ''' <summary>Clicks a control as the mouse does, for controls without PerformClick.</summary>
+    Sub Click(target As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
+    End Sub
+
+    Sub ClickLink(link As LinkLabel)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).
+            Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+    End Sub
+
+    ''' <summary>Waits until explorer.exe was handed what, and tells whether it was.</summary>
+    Function Opened(what As String) As Boolean
+        Return WaitFor(Function() IO.File.Exists(Explorer) AndAlso IO.File.ReadAllLines(Explorer).Contains(what), 10)
+    End Function
+
+    ''' <summary>A new folder in the working folder with the given number of files of the given size.</summary>
+    Function NewFolder(Optional files As Integer = 0, Optional bytes As Integer = 0) As String
+        Dim folder = IO.Path.Combine(WorkFolder, "folder" & IO.Directory.GetDirectories(WorkFolder).Length)
+        IO.Directory.CreateDirectory(folder)
+        For i = 1 To files
+            IO.File.WriteAllBytes(IO.Path.Combine(folder, "file" & i & ".bin"), New Byte(bytes - 1) {})
+        Next
+        Return folder
+    End Function
+
     ''' <summary>Forgets the forms and module state of the previous test, as at a new start.</summary>
     Sub Fresh()
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
@@ -130,6 +177,6 @@ Public Module UI
         strSource = Nothing : strDest = Nothing : boolSource = False : boolDest = False
         boolStart_Time_Force = True : start_Time = Nothing : stop_Time = Nothing
         boolFilelistautoscrool = True : boolFromOptions = False
-        replies.Clear() : Dialogs.Clear()
+        replies.Clear() : Dialogs.Clear() : IO.File.Delete(Explorer)
     End Sub
 End Module
