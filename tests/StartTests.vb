@@ -11,13 +11,19 @@ Public Class StartTests
                    For Each label In {m.lblFileName, m.lblDifPercentage, m.lblDirDiff, m.lblTimeKbps, m.lblEta}
                        Assert.Equal("", label.Text)
                    Next
-                   Assert.True(IO.File.Exists("c:\temp\RoboCopRoboCopy\RoboRC.bat"))
+                   ' RoboRC.bat leaves its PID where ReaderPID looks for it
+                   Dim pidLines = IO.File.ReadAllLines("c:\temp\RoboCopRoboCopy\RoboRC.bat").Where(Function(l) l.ToLower().Contains("pid.ini"))
+                   Assert.Equal(4, pidLines.Count())
+                   Assert.All(pidLines, Sub(l) Assert.Contains("c:\temp\RoboCopRoboCopy\pid.ini", l))
                End Sub)
     End Sub
 
     <Fact>
     Sub StartWithDashSEndsTheProcessNamedInPidIni()
         Dim folder = UI.NewFolder(1, 1024), run = UI.NewFolder()
+        For i = 1 To 40 ' each folder scanned updates the size label from the worker
+            IO.Directory.CreateDirectory(IO.Path.Combine(folder, "sub" & i))
+        Next
         IO.Directory.CreateDirectory(IO.Path.Combine(run, "c:\temp\RoboCopRoboCopy"))
         Dim launcher = Process.Start("sleep", "60")
         IO.File.WriteAllText(IO.Path.Combine(run, "c:\temp\RoboCopRoboCopy\pid.ini"), "PID=" & launcher.Id & vbCrLf)
@@ -25,7 +31,7 @@ Public Class StartTests
                                         .WorkingDirectory = run, .UseShellExecute = False})
         Try
             Assert.True(launcher.WaitForExit(30000))
-            Assert.False(program.HasExited)
+            Assert.False(program.WaitForExit(3000)) ' sizing the folder must not end it
         Finally
             If Not launcher.HasExited Then launcher.Kill()
             program.Kill()

@@ -156,7 +156,7 @@ Public Module UI
 
     ''' <summary>A new folder in the working folder with the given number of files of the given size.</summary>
     Function NewFolder(Optional files As Integer = 0, Optional bytes As Integer = 0) As String
-        Dim folder = IO.Path.Combine(WorkFolder, "folder" & IO.Directory.GetDirectories(WorkFolder).Length)
+        Dim folder = IO.Path.Combine(WorkFolder, "folder" & IO.Directory.CreateDirectory(WorkFolder).GetDirectories().Length)
         IO.Directory.CreateDirectory(folder)
         For i = 1 To files
             IO.File.WriteAllBytes(IO.Path.Combine(folder, "file" & i & ".bin"), New Byte(bytes - 1) {})
