@@ -61,6 +61,7 @@ Public Module UI
         AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
                                                            pump.BeginInvoke(New Action(AddressOf Application.ExitThread))
                                                            t.Join(5000)
+                                                           IO.Directory.Delete(WorkFolder, True)
                                                        End Sub
     End Sub
 
@@ -70,7 +71,8 @@ Public Module UI
     End Sub
 
     ' A dialog is answered on the tick after it was first seen, so it stays open a moment as
-    ' for a person. Without a queued reply it gets No, Cancel or OK.
+    ' for a person. Without a queued reply a message box gets its last button (No or OK) and
+    ' another dialog its OK button.
     Private Sub Answer(sender As Object, e As EventArgs)
         answered.RemoveWhere(Function(f) Not f.Visible) ' a closed dialog may be shown again
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
