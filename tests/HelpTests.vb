@@ -11,7 +11,7 @@ Public Class HelpTests
                    Dim m = MainForm()
                    m.Show()
                    m.btnHelp.PerformClick()
-                   Dim help = Global.RoboCop_RoboCopy.My.MyProject.Forms.OptionsHelp
+                   Dim help = UI.Forms().OptionsHelp
                    Assert.True(help.Visible)
                    For Each word In {"MIR", "XO", "E (", "V (", "ETA", "MON", "MOT", "Retries", "Wait", "Build Script", "progress bar"}
                        Assert.Contains(word, help.lblHelpDesc.Text)
@@ -24,9 +24,9 @@ Public Class HelpTests
                    help.VistCybetorweeblycomToolStripMenuItem.PerformClick()
                    Assert.True(UI.Opened(Website))
                    help.CheckForAnUpdateToolStripMenuItem.PerformClick()
-                   Assert.True(Global.RoboCop_RoboCopy.My.MyProject.Forms.UpdateCheck.Visible)
+                   Assert.True(UI.Forms().UpdateCheck.Visible)
                    help.AboutToolStripMenuItem.PerformClick()
-                   Dim about = Global.RoboCop_RoboCopy.My.MyProject.Forms.AboutBox1
+                   Dim about = UI.Forms().AboutBox1
                    Assert.Equal({"RoboCop RoboCopy", "Version 1.0.0.0"}, {about.lblTitle.Text, about.lblVersion.Text})
                    about.OKButton.PerformClick()
                    Assert.False(about.Visible)
@@ -40,7 +40,7 @@ Public Class HelpTests
                    Const Key = "HKEY_CLASSES_ROOT\Folder\shell\RoboCop RoboCopy Source\command"
                    Assert.True(ReadRegSettings())
                    Assert.Equal("""C:\temp\RoboCopRoboCopy\RoboRC.bat"" 1 ""%1""", Microsoft.Win32.Registry.GetValue(Key, "", Nothing))
-                   Dim help = Global.RoboCop_RoboCopy.My.MyProject.Forms.OptionsHelp
+                   Dim help = UI.Forms().OptionsHelp
                    help.Show()
                    Assert.Equal("Uninstall R-Click Options", help.lblRClickOptions.Text)
                    UI.ClickLink(help.lblRClickOptions)
@@ -59,7 +59,7 @@ Public Class HelpTests
         UI.Run(Sub()
                    UI.Fresh()
                    Dim page = IO.Path.Combine(Environment.GetEnvironmentVariable("UPDATE_PAGES"), "updates.example", "1000.html")
-                   Dim forms = Global.RoboCop_RoboCopy.My.MyProject.Forms
+                   Dim forms = UI.Forms()
                    forms.UpdateCheck.Show()
                    Assert.True(UI.WaitFor(Function() UI.Dialogs.Count = 1))
                    Assert.Equal("Latest Version: This version is the latest version.  No update required.", UI.Dialogs(0))

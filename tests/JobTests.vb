@@ -73,7 +73,7 @@ Public Class JobTests
                    Assert.Matches("^Average: [0-9]+\.[0-9]{2} MB/s$", m.lblTimeKbps.Text)
                    Assert.Equal("100.00%", m.lblDifPercentage.Text)
                    Assert.Equal(100, m.PBTotal.Value)
-                   Assert.Contains(Global.RoboCop_RoboCopy.My.MyProject.Forms.FileList.lstFiles.Items.Cast(Of String), Function(line) line.EndsWith(" | " & IO.Path.Combine(dest, "file1.bin")))
+                   Assert.Contains(UI.Forms().FileList.lstFiles.Items.Cast(Of String), Function(line) line.EndsWith(" | " & IO.Path.Combine(dest, "file1.bin")))
                    Assert.False(m.TimerKbps.Enabled Or m.TimerEta.Enabled)
                End Sub)
     End Sub

@@ -109,9 +109,13 @@ Public Module UI
         Return all
     End Function
 
-    ''' <summary>The program's main form: its default instance, as the program's code reaches it.</summary>
+    ''' <summary>The program's default forms, as the program's code reaches them.</summary>
+    Friend Function Forms() As Global.RoboCop_RoboCopy.My.MyProject.MyForms
+        Return Global.RoboCop_RoboCopy.My.MyProject.Forms
+    End Function
+
     Function MainForm() As Main
-        Return Global.RoboCop_RoboCopy.My.MyProject.Forms.Main
+        Return Forms().Main
     End Function
 
     ''' <summary>Lets the message loop run until condition holds or the time is up.</summary>
@@ -171,11 +175,9 @@ Public Module UI
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
-        Global.RoboCop_RoboCopy.My.MyProject.Forms.Main = Nothing
-        Global.RoboCop_RoboCopy.My.MyProject.Forms.FileList = Nothing
-        Global.RoboCop_RoboCopy.My.MyProject.Forms.OptionsHelp = Nothing
-        Global.RoboCop_RoboCopy.My.MyProject.Forms.UpdateCheck = Nothing
-        Global.RoboCop_RoboCopy.My.MyProject.Forms.AboutBox1 = Nothing
+        With Forms()
+            .Main = Nothing : .FileList = Nothing : .OptionsHelp = Nothing : .UpdateCheck = Nothing : .AboutBox1 = Nothing
+        End With
         strSource = Nothing : strDest = Nothing : boolSource = False : boolDest = False
         boolStart_Time_Force = True : start_Time = Nothing : stop_Time = Nothing
         boolFilelistautoscrool = True : boolFromOptions = False

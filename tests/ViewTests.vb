@@ -30,7 +30,7 @@ Public Class ViewTests
                    UI.Pick(m.FBDSource, source, AddressOf m.SelectSourceDirectory)
                    UI.Pick(m.FBDDestination, dest, AddressOf m.SelectDestinationDirectory)
                    m.btnFileLister.PerformClick()
-                   Dim list = Global.RoboCop_RoboCopy.My.MyProject.Forms.FileList
+                   Dim list = UI.Forms().FileList
                    Assert.True(list.Visible)
                    Dim copied = IO.Path.Combine(dest, "copied.txt")
                    IO.File.WriteAllText(copied, "x")
