@@ -163,13 +163,14 @@ Module ModuleMain
     Function ReadRegSettings()
         Try
             ' Only the source entry's "ver" value is checked. Both entries are written together,
-            ' and an existing one is never rewritten for a newer version.
+            ' and an existing one is never rewritten for a newer version. The command runs RoboRC.bat
+            ' from the program's own folder, since any local user may replace files in c:\temp.
             If My.Computer.Registry.GetValue("HKEY_CLASSES_ROOT\Folder\shell\RoboCop RoboCopy Source\command", "ver", Nothing) Is Nothing Then
                 My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Folder\shell\RoboCop RoboCopy Source\command", "ver", My.Application.Info.Version.ToString)
-                My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Folder\shell\RoboCop RoboCopy Source\command", "", """C:\temp\RoboCopRoboCopy\RoboRC.bat"" 1 ""%1""")
+                My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Folder\shell\RoboCop RoboCopy Source\command", "", """" & My.Application.Info.DirectoryPath & "\RoboRC.bat"" 1 ""%1""")
 
                 My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Folder\shell\RoboCop RoboCopy Destination\command", "ver", My.Application.Info.Version.ToString)
-                My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Folder\shell\RoboCop RoboCopy Destination\command", "", """C:\temp\RoboCopRoboCopy\RoboRC.bat"" 2 ""%1""")
+                My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Folder\shell\RoboCop RoboCopy Destination\command", "", """" & My.Application.Info.DirectoryPath & "\RoboRC.bat"" 2 ""%1""")
                 boolRegInstalled = True
             Else
                 boolRegInstalled = True

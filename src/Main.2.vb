@@ -463,9 +463,11 @@ Partial Public Class Main
     End Sub
     Sub WriteRoboRC() 'This writes the RoboRC.bat file or remote control script
         Try
-            If My.Computer.FileSystem.FileExists("c:\temp\RoboCopRoboCopy\RoboRC.bat") = True Then My.Computer.FileSystem.DeleteFile("c:\temp\RoboCopRoboCopy\RoboRC.bat")
+            ' The script and the program it starts stay in the program's own folder, which the
+            ' right-click command names: files in c:\temp may be replaced by any local user.
+            If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\RoboRC.bat") = True Then My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & "\RoboRC.bat")
             Dim bat As StreamWriter
-            bat = My.Computer.FileSystem.OpenTextFileWriter("c:\temp\RoboCopRoboCopy\RoboRC.bat", False)
+            bat = My.Computer.FileSystem.OpenTextFileWriter(My.Application.Info.DirectoryPath & "\RoboRC.bat", False)
             bat.WriteLine("@echo off")
             bat.WriteLine("@echo off")
             bat.WriteLine("CLS")
@@ -494,11 +496,11 @@ Partial Public Class Main
             ' If find matched, an instance is already running, so the folder is handed over
             ' through source.ini for GetSource. Otherwise a new instance is started with -s and
             ' the folder.
-            bat.WriteLine("if " + Chr(34) + "%errorlevel%" + Chr(34) + "==" + Chr(34) + "0" + Chr(34) + " (echo SOURCE=%strarg2%>c:\temp\RoboCopRoboCopy\source.ini) & (echo SOURCE=%strarg2% c:\temp\RoboCopRoboCopy\source.ini) else  (echo Launching...""C:\temp\RoboCopRoboCopy\RoboCopRoboCopy.exe"" -s %strArg2%) & (""C:\temp\RoboCopRoboCopy\RoboCopRoboCopy.exe"" -s %strArg2%)")
+            bat.WriteLine("if " + Chr(34) + "%errorlevel%" + Chr(34) + "==" + Chr(34) + "0" + Chr(34) + " (echo SOURCE=%strarg2%>c:\temp\RoboCopRoboCopy\source.ini) & (echo SOURCE=%strarg2% c:\temp\RoboCopRoboCopy\source.ini) else  (echo Launching...""" + My.Application.Info.DirectoryPath + "\RoboCopRoboCopy.exe"" -s %strArg2%) & (""" + My.Application.Info.DirectoryPath + "\RoboCopRoboCopy.exe"" -s %strArg2%)")
             bat.WriteLine("GOTO END")
             bat.WriteLine(":2")
             bat.WriteLine("tasklist | find /I " + Chr(34) + "RoboCopRoboCopy.exe" + Chr(34))
-            bat.WriteLine("if " + Chr(34) + "%errorlevel%" + Chr(34) + "==" + Chr(34) + "0" + Chr(34) + " (echo DEST=%strarg2%>c:\temp\RoboCopRoboCopy\dest.ini) & (echo DEST=%strarg2% c:\temp\RoboCopRoboCopy\dest.ini) else (echo Launching...""C:\temp\RoboCopRoboCopy\RoboCopRoboCopy.exe"" -d %strArg2%) & (""C:\temp\RoboCopRoboCopy\RoboCopRoboCopy.exe"" -d %strArg2%)")
+            bat.WriteLine("if " + Chr(34) + "%errorlevel%" + Chr(34) + "==" + Chr(34) + "0" + Chr(34) + " (echo DEST=%strarg2%>c:\temp\RoboCopRoboCopy\dest.ini) & (echo DEST=%strarg2% c:\temp\RoboCopRoboCopy\dest.ini) else (echo Launching...""" + My.Application.Info.DirectoryPath + "\RoboCopRoboCopy.exe"" -d %strArg2%) & (""" + My.Application.Info.DirectoryPath + "\RoboCopRoboCopy.exe"" -d %strArg2%)")
             bat.WriteLine("GOTO END")
             bat.WriteLine(":END")
             bat.WriteLine("EXIT")

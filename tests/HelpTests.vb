@@ -38,8 +38,11 @@ Public Class HelpTests
         UI.Run(Sub()
                    UI.Fresh()
                    Const Key = "HKEY_CLASSES_ROOT\Folder\shell\RoboCop RoboCopy Source\command"
+                   Microsoft.Win32.Registry.ClassesRoot.DeleteSubKeyTree("Folder\shell\RoboCop RoboCopy Source", False)
                    Assert.True(ReadRegSettings())
-                   Assert.Equal("""C:\temp\RoboCopRoboCopy\RoboRC.bat"" 1 ""%1""", Microsoft.Win32.Registry.GetValue(Key, "", Nothing))
+                   ' the command runs RoboRC.bat from the program's folder, not from the shared c:\temp
+                   Dim folder = IO.Path.GetDirectoryName(GetType(Main).Assembly.Location)
+                   Assert.Equal("""" & folder & "\RoboRC.bat"" 1 ""%1""", Microsoft.Win32.Registry.GetValue(Key, "", Nothing))
                    Dim help = UI.Forms().OptionsHelp
                    help.Show()
                    Assert.Equal("Uninstall R-Click Options", help.lblRClickOptions.Text)

@@ -11,10 +11,14 @@ Public Class StartTests
                    For Each label In {m.lblFileName, m.lblDifPercentage, m.lblDirDiff, m.lblTimeKbps, m.lblEta}
                        Assert.Equal("", label.Text)
                    Next
-                   ' RoboRC.bat leaves its PID where ReaderPID looks for it
-                   Dim pidLines = IO.File.ReadAllLines("c:\temp\RoboCopRoboCopy\RoboRC.bat").Where(Function(l) l.ToLower().Contains("pid.ini"))
+                   ' RoboRC.bat, beside the program, leaves its PID where ReaderPID looks for it
+                   Dim folder = IO.Path.GetDirectoryName(GetType(Main).Assembly.Location)
+                   Dim lines = IO.File.ReadAllLines(folder & "\RoboRC.bat")
+                   Dim pidLines = lines.Where(Function(l) l.ToLower().Contains("pid.ini"))
                    Assert.Equal(4, pidLines.Count())
                    Assert.All(pidLines, Sub(l) Assert.Contains("c:\temp\RoboCopRoboCopy\pid.ini", l))
+                   ' and starts the program from there, not from the shared c:\temp
+                   Assert.Equal(2, lines.Where(Function(l) l.Contains("(""" & folder & "\RoboCopRoboCopy.exe"" -")).Count())
                End Sub)
     End Sub
 
