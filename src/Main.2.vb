@@ -427,6 +427,9 @@ Partial Public Class Main
         If strPath.IndexOfAny(Path.GetInvalidPathChars()) >= 0 Then
             Throw New ArgumentException("The folder name contains characters that are not allowed: " + strPath)
         End If
+        ' A backslash right before the closing quote would escape it, so trailing backslashes are
+        ' doubled: the drive root C:\ is written as "C:\\", which robocopy reads back as C:\.
+        strPath += strPath.Substring(strPath.TrimEnd("\"c).Length)
         ' Inside a batch file a single % starts a variable reference, so each one is doubled:
         ' C:\Sales 100%\Q1 is written as "C:\Sales 100%%\Q1" and cmd reads it back with one %.
         Return Chr(34) + strPath.Replace("%", "%%") + Chr(34)

@@ -53,11 +53,16 @@ Public Class JobTests
                    Assert.Equal(command, Script(0)(8))
                    m.chkMir.Checked = True
                    Assert.False(m.chkxo.Checked Or m.chkE.Checked)
+                   ' a drive root's backslash must not escape its closing quote
+                   strSource = "C:\"
+                   m.CalculateRobo() : m.RunRobo()
+                   command = "Robocopy.exe ""C:\\"" ""/backup"" /MIR /MON:3 /MOT:40 /r:2 /w:9"
+                   Assert.Equal(command, Script(1)(8))
                    strSource = "/data/bad" & Chr(0)
                    UI.Reply("OK")
                    m.CalculateRobo() : m.RunRobo()
                    Assert.StartsWith("There has been an Error: There was an Internal error." & vbCrLf & "Error: The folder name contains characters that are not allowed", UI.Dialogs.Last())
-                   Assert.Equal(command, Script(1)(8))
+                   Assert.Equal(command, Script(2)(8))
                End Sub)
     End Sub
 
