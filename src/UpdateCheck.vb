@@ -4,6 +4,7 @@ Imports System.Net.WebRequestMethods
 Public Class UpdateCheck
 
     Public Delegate Sub settextcallback(ByVal [text] As String)
+    Dim boolCheckFailed As Boolean  ' a check failed with something other than a not-found reply
     Private Sub SetText_lblStatus(ByVal [text] As String)
         ' Writes to the label from a non-UI thread are marshalled to the form's thread with
         ' Invoke.
@@ -58,6 +59,9 @@ Public Class UpdateCheck
             ' If the file does not exist, an exception will be thrown.
         Catch ex As System.Net.WebException
             fileRequest = Nothing
+            ' Only a not-found reply says that the file is missing. A time-out, a refused
+            ' connection or a server error is noted in boolCheckFailed.
+            boolCheckFailed = Not (TypeOf ex.Response Is System.Net.HttpWebResponse AndAlso CType(ex.Response, System.Net.HttpWebResponse).StatusCode = System.Net.HttpStatusCode.NotFound)
             Return False
         End Try
 
@@ -88,9 +92,9 @@ Public Class UpdateCheck
 
             ' A failure here reports no internet rather than offering an update.
             If FileExists("http://www.google.com") = True Then 'check if we can access google to fetch the update file
-                ' A missing page means an update exists. Any WebException counts as missing, not
-                ' only a not-found reply.
-                If FileExists("http://updates.example/" & tmpAppVersion & ".html") = False Then 'check if the current verison is outdated
+                ' A missing page means an update exists. Only a not-found reply counts as missing;
+                ' any other failure is reported as an error.
+                If FileExists("http://updates.example/" & tmpAppVersion & ".html") = False AndAlso Not boolCheckFailed Then 'check if the current verison is outdated
                     SetText_lblStatus(My.Computer.Clock.LocalTime & " - Update Found!") 'set the status of the check"
 
                     Me.ProgressBar1.Style = ProgressBarStyle.Continuous
@@ -114,6 +118,12 @@ Public Class UpdateCheck
                     Else
                         Me.Close()
                     End If
+                ElseIf boolCheckFailed Then
+                    SetText_lblStatus(My.Computer.Clock.LocalTime & " - ERROR - Failed to connect.") 'set the status of the check
+                    Me.ProgressBar1.Style = ProgressBarStyle.Continuous
+                    Me.ProgressBar1.Value = 100
+                    MsgBox("There was an error connecting to updates.example/robocop-robocopy." & vbNewLine & "Please try again later.", MsgBoxStyle.Exclamation, "Error Checking for Updates")
+                    Me.Close()
                 Else
                     SetText_lblStatus(My.Computer.Clock.LocalTime & " - No update required.  This is the latest verison") 'set the status of the check"
 
