@@ -63,10 +63,10 @@ Public Class OptionsHelp
 
     Private Sub BWRightClickOptionsUN_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWRightClickOptionsUN.DoWork
         Try
-            ' DeleteSubKeyTree throws if a key is absent. If Source fails, Destination is not
-            ' tried. If Destination fails, Source is already gone, yet the flags stay unchanged.
-            My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("Folder\shell\RoboCop RoboCopy Source")
-            My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("Folder\shell\RoboCop RoboCopy Destination")
+            ' A key that is already absent is passed over, so a retry after a failed Destination
+            ' delete finishes the uninstall instead of failing on the Source key already gone.
+            My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("Folder\shell\RoboCop RoboCopy Source", False)
+            My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("Folder\shell\RoboCop RoboCopy Destination", False)
             ' The flags change only after both keys are deleted. boolUN is what the completed
             ' handler checks before resetting the label.
             boolUN = True
