@@ -173,7 +173,7 @@ Partial Public Class Main
         Try
             If strSource <> "" Then
                 'There is a source and destination
-                Me.Text = String.Format("RoboCop RoboCopy " + " " + strSource + "  --  " + strDest)
+                Me.Text = String.Format("RoboCop RoboCopy  {0}  --  {1}", strSource, strDest)
             Else
                 Me.Text = String.Format("RoboCop RoboCopy")
             End If

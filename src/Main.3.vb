@@ -167,7 +167,7 @@ Partial Public Class Main
             strDest = strDestarr(i)
             FSWSource.Path = strSource
             FSWDest.Path = strDest
-            Me.Text = String.Format("RoboCop RoboCopy  " & strSource & "  --  " & strDest)
+            Me.Text = String.Format("RoboCop RoboCopy  {0}  --  {1}", strSource, strDest)
             ' Only the source size is recalculated here. The destination is refreshed by FSWDest
             ' events and TimerFSW.
             If Me.BWDirSize.IsBusy <> True Then
