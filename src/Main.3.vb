@@ -241,10 +241,9 @@ Partial Public Class Main
         Try
             If Not boolMir = True Then
 
-                ' A Start followed at once by Stop leaves TimerFSW stopped whenever boolMir is
-                ' False.
-                TimerFSW.Start()
+                ' Stop and Start again resets TimerFSW, so it goes on refreshing the destination.
                 TimerFSW.Stop()
+                TimerFSW.Start()
             End If
         Catch ex As Exception
 
@@ -285,8 +284,8 @@ Partial Public Class Main
         ' start/reset the timer
         Try
             If Not boolMir = True Then
-                TimerFSW.Start()
                 TimerFSW.Stop()
+                TimerFSW.Start()
             End If
         Catch ex As Exception
 
