@@ -112,12 +112,15 @@ Module ModuleMain
                     Main.WriteRoboRC()                                          'Write the RoboRC File
                 Catch ex As Exception
                 End Try
-                If My.Computer.FileSystem.FileExists("C:\temp\RoboCopRoboCopy\Robocopy.exe") = False Then  'IF RoboCopy dont exist copy it
-                    If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\RoboCopy.exe") = True Then
-                        My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\RoboCopy.exe", _
-                                            "C:\temp\RoboCopRoboCopy\RoboCopy.exe", True)        'Copy RoboCopy
+                Try
+                    If My.Computer.FileSystem.FileExists("C:\temp\RoboCopRoboCopy\Robocopy.exe") = False Then  'IF RoboCopy dont exist copy it
+                        If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\RoboCopy.exe") = True Then
+                            My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\RoboCopy.exe", _
+                                                "C:\temp\RoboCopRoboCopy\RoboCopy.exe", True)        'Copy RoboCopy
+                        End If
                     End If
-                End If
+                Catch ex As Exception
+                End Try
                 Try
                     Dim args() As String = Environment.GetCommandLineArgs        'Get the arguments from sendto button
                     ' The menu passes "-s" or "-d" and a folder path; a flag without a path throws

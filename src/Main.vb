@@ -39,9 +39,9 @@ Partial Public Class Main
                 'Auto move needed files to correct location
                 If My.Computer.FileSystem.DirectoryExists("c:\temp\RoboCopRoboCopy") = False Then My.Computer.FileSystem.CreateDirectory("c:\temp\RoboCopRoboCopy")
                 Try
-                    ' The relative name resolves against the current working directory. If the
-                    ' copy fails, for example because the target is locked, the error is ignored.
-                    My.Computer.FileSystem.CopyFile(My.Application.Info.AssemblyName & ".exe",
+                    ' The program is copied from its own folder, whatever the working directory. If
+                    ' the copy fails, for example because the target is locked, the error is ignored.
+                    My.Computer.FileSystem.CopyFile(IO.Path.Combine(My.Application.Info.DirectoryPath, My.Application.Info.AssemblyName & ".exe"),
                                                     "C:\temp\RoboCopRoboCopy\RoboCopRoboCopy.exe", True)
                 Catch ex As Exception
                 End Try
@@ -50,13 +50,16 @@ Partial Public Class Main
                 Catch ex As Exception
                 End Try
                 ' Robocopy is copied only when it is missing, and it is never overwritten. A
-                ' failure here jumps to the outer Catch, which skips the argument handling below.
-                If My.Computer.FileSystem.FileExists("C:\temp\RoboCopRoboCopy\Robocopy.exe") = False Then
-                    If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\RoboCopy.exe") = True Then
-                        My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\RoboCopy.exe",
-                                                        "C:\temp\RoboCopRoboCopy\RoboCopy.exe", True)
+                ' failure here is ignored like the one above, so the arguments below are still read.
+                Try
+                    If My.Computer.FileSystem.FileExists("C:\temp\RoboCopRoboCopy\Robocopy.exe") = False Then
+                        If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\RoboCopy.exe") = True Then
+                            My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\RoboCopy.exe",
+                                                            "C:\temp\RoboCopRoboCopy\RoboCopy.exe", True)
+                        End If
                     End If
-                End If
+                Catch ex As Exception
+                End Try
                 'Listen for first instance kill orders
                 Try
                     Dim values() As String = System.Environment.GetCommandLineArgs
