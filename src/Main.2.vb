@@ -125,6 +125,8 @@ Partial Public Class Main
             lblDestination.Text = strDir
             'Write the address into the options
             strDest = strDir
+            'Place the new destination into the watcher
+            FSWDest.Path = strDest
             'Let the program know that there is a directory
             boolDest = True
             'Start the thread - Threading is so fantastic.
