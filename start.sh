@@ -8,5 +8,4 @@ app=$PWD/work/app
 dotnet build src -nologo -v q -o "$app"
 . stubs/env.sh "$app"
 cd "$app"
-[ -n "$DISPLAY" ] || xvfb=(xvfb-run -a -s "-screen 0 1280x1024x24")
-"${xvfb[@]}" mono RoboCopRoboCopy.exe "$@"
+mono RoboCopRoboCopy.exe "$@"
