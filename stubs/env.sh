@@ -13,8 +13,9 @@ export http_proxy="http://127.0.0.1:$port/"
 "$stubs/batlaunch" "$1" &
 launcher=$!
 if [ -z "$DISPLAY" ]; then
-    # Xvfb picks a free display and writes its number once it takes connections
-    exec {xfd}< <(exec Xvfb -displayfd 1 -screen 0 1280x1024x24 -nolisten tcp 2>/dev/null)
+    # Xvfb picks a free display and writes its number once it takes connections; without
+    # -noreset it resets when its last client leaves, and a client connecting then fails
+    exec {xfd}< <(exec Xvfb -displayfd 1 -screen 0 1280x1024x24 -nolisten tcp -noreset 2>/dev/null)
     xvfb=$!
     read -r n <&$xfd
     export DISPLAY=:$n
