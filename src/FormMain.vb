@@ -127,8 +127,8 @@ Module ModuleMain
                     ' here and the message is shown.
                     If args.Length > 1 Then
                         If args(1) = "-s" Then                                  'source item
-                            Main.lblSource.Text = args(2).ToString
-                            strSource = args(2).ToString
+                            Main.lblSource.Text = args(2)
+                            strSource = args(2)
 
                             Main.FSWSource.Path = strSource
                             boolSource = True
@@ -137,8 +137,8 @@ Module ModuleMain
                             ' IsBusy check.
                             If Main.BWDirSize.IsBusy <> True Then Main.BWDirSize.RunWorkerAsync()       ' Start the asynchronous operation.
                         ElseIf args(1) = "-d" Then                              'destination item
-                            Main.lblDestination.Text = args(2).ToString
-                            strDest = args(2).ToString
+                            Main.lblDestination.Text = args(2)
+                            strDest = args(2)
 
                             Main.FSWDest.Path = strDest
                             boolDest = True

@@ -177,7 +177,7 @@ Partial Public Class Main
                 'There is a source and destination
                 Me.Text = String.Format("RoboCop RoboCopy  {0}  --  {1}", strSource, strDest)
             Else
-                Me.Text = String.Format("RoboCop RoboCopy")
+                Me.Text = "RoboCop RoboCopy"
             End If
             If BGMainOptions.Visible = True Then
                 BGMainProgress.Text = "RoboCop RoboCopy"
@@ -192,7 +192,7 @@ Partial Public Class Main
             Else
                 BGMainProgress.Text = ""
                 boolUptrue = False
-                Me.Text = String.Format("RoboCop RoboCopy")
+                Me.Text = "RoboCop RoboCopy"
                 BGMainOptions.Visible = True
                 GBMainTOP.Visible = True
                 btnOptionsUpDw.BackgroundImage = My.Resources.resources.up_ico1_ico2
@@ -316,7 +316,7 @@ Partial Public Class Main
             'Write the address into the options.
             lblSource.Text = FBDSource.SelectedPath
             'Assign the strSource 
-            strSource = FBDSource.SelectedPath.ToString
+            strSource = FBDSource.SelectedPath
             'Place the new source into the the watcher
             FSWSource.Path = strSource
             'Let the program know that there is a directory
@@ -339,9 +339,9 @@ Partial Public Class Main
             'Write the address into the options.
             lblDestination.Text = FBDDestination.SelectedPath
             'Write the address into the options
-            strDest = FBDDestination.SelectedPath.ToString
+            strDest = FBDDestination.SelectedPath
             'Place the new dir os the the watcher
-            FSWDest.Path = FBDDestination.SelectedPath.ToString
+            FSWDest.Path = FBDDestination.SelectedPath
             'Let the program know that there is a directory
             boolDest = True
             Try
@@ -538,7 +538,7 @@ Partial Public Class Main
                     ' as 50 percent.
                     strPercentage = FormatPercent(decDir2 / decDir1, -1)
                     intPercentage = Format(decDir2 / decDir1 * 100, "0")
-                    SetText_lblDifPercentage((strPercentage))
+                    SetText_lblDifPercentage(strPercentage)
                 End If
             End If
         Catch ex As Exception

@@ -89,17 +89,17 @@ Partial Public Class Main
                 lngDir2KB = Math.Round(lngSizeofDest / 1024) 'KB
                 lngDir2MB = lngDir2KB / 1024 'MB
                 lngDir2GB = lngDir2MB / 1024
-                SetText_lblDirSize2(lngDir2KB & " KB   " & CStr(Format(lngDir2MB, "0.00")) & " MB   " & CStr(Format(lngDir2GB, "0.0000")) & " GB")
+                SetText_lblDirSize2(lngDir2KB & " KB   " & Format(lngDir2MB, "0.00") & " MB   " & Format(lngDir2GB, "0.0000") & " GB")
                 decDir2 = lngDir2KB 'MB
                 ' FormatPercent uses two decimals by default. The completion checks compare
                 ' lblDifPercentage against the exact text "100.00%", so this format and the check
                 ' must change together.
-                Dim strDifPercentage As String = CStr(FormatPercent(decDir2 / decDir1))
+                Dim strDifPercentage As String = FormatPercent(decDir2 / decDir1)
                 ' Format returns a String that is converted implicitly to Integer. Example: 512 /
                 ' 2048 * 100 gives "25".
                 Dim strDirPercentage As Integer = Format(decDir2 / decDir1 * 100, "0")  ' lngDir2MB / lngDir1MB
-                SetText_lblDirSize2(CStr(lngDir2KB) & " KB   " & CStr(Format(lngDir2MB, "0.00")) & " MB   " & CStr(Format(lngDir2GB, "0.0000")) & " GB")
-                SetText_lblDirDiff(CStr(decDir1 - decDir2) & " KB   " & CStr(Format(lngDir1MB - lngDir2MB, "0.00")) & " MB   " & CStr(Format(lngDir1GB - lngDir2GB, "0.0000")) & " GB")
+                SetText_lblDirSize2(lngDir2KB & " KB   " & Format(lngDir2MB, "0.00") & " MB   " & Format(lngDir2GB, "0.0000") & " GB")
+                SetText_lblDirDiff((decDir1 - decDir2) & " KB   " & Format(lngDir1MB - lngDir2MB, "0.00") & " MB   " & Format(lngDir1GB - lngDir2GB, "0.0000") & " GB")
                 SetText_lblDifPercentage(strDifPercentage)
 
                 If Not boolRoboRunning = True Then
@@ -254,7 +254,7 @@ Partial Public Class Main
 
     Private Sub FSWDest_created(ByVal sender As Object, ByVal e As System.IO.FileSystemEventArgs) Handles FSWDest.Created
         ' Just doing some filelist array stuff...
-        Dim strTempFile As String = e.FullPath.ToString
+        Dim strTempFile As String = e.FullPath
         Dim strFileName As String = e.Name
 
         SetText_lblFileName(strTempFile)
@@ -363,14 +363,14 @@ Partial Public Class Main
     Private Sub BWDirSize_WorkCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BWDirSize.RunWorkerCompleted
         ' moved from dowork()
         Try
-            lblDirSize1.Text = lngDir1KB & " KB   " & CStr(Format(lngDir1MB, "0.00")) & " MB   " & CStr(Format(lngDir1GB, "0.0000")) & " GB"
+            lblDirSize1.Text = lngDir1KB & " KB   " & Format(lngDir1MB, "0.00") & " MB   " & Format(lngDir1GB, "0.0000") & " GB"
             ' Percentages are shown only once a destination is set. Before that, decDir2 would be
             ' meaningless.
             If Not strDest Is Nothing Then
                 ' set and declare percentage stuff
-                Dim strDifPercentage As String = CStr(FormatPercent(decDir2 / decDir1))
+                Dim strDifPercentage As String = FormatPercent(decDir2 / decDir1)
                 Dim strDirPercentage As Integer = Format(decDir2 / decDir1 * 100, "0")
-                SetText_lblDirDiff(CStr(decDir1 - decDir2) & " KB   " & CStr(Format(lngDir1MB - lngDir2MB, "0.00")) & " MB   " & CStr(Format(lngDir1GB - lngDir2GB, "0.0000")) & " GB")
+                SetText_lblDirDiff((decDir1 - decDir2) & " KB   " & Format(lngDir1MB - lngDir2MB, "0.00") & " MB   " & Format(lngDir1GB - lngDir2GB, "0.0000") & " GB")
                 SetText_lblDifPercentage(strDifPercentage)
                 Try
                     ' ProgressBar.Value throws ArgumentOutOfRangeException above Maximum. This
@@ -423,11 +423,11 @@ Partial Public Class Main
 
     Private Sub BWDirSize2_WorkCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BWDirSize2.RunWorkerCompleted
         Try
-            Dim strDifPercentage As String = CStr(FormatPercent(decDir2 / decDir1))
+            Dim strDifPercentage As String = FormatPercent(decDir2 / decDir1)
             Dim strDirPercentage As Integer = Format(decDir2 / decDir1 * 100, "0")
 
-            SetText_lblDirSize2(lngDir2KB & " KB   " & CStr(Format(lngDir2MB, "0.00")) & " MB   " & CStr(Format(lngDir2GB, "0.0000")) & " GB")
-            SetText_lblDirDiff(CStr(decDir1 - decDir2) & " KB   " & CStr(Format(lngDir1MB - lngDir2MB, "0.00")) & " MB   " & CStr(Format(lngDir1GB - lngDir2GB, "0.0000")) & " GB")
+            SetText_lblDirSize2(lngDir2KB & " KB   " & Format(lngDir2MB, "0.00") & " MB   " & Format(lngDir2GB, "0.0000") & " GB")
+            SetText_lblDirDiff((decDir1 - decDir2) & " KB   " & Format(lngDir1MB - lngDir2MB, "0.00") & " MB   " & Format(lngDir1GB - lngDir2GB, "0.0000") & " GB")
             SetText_lblDifPercentage(strDifPercentage)
             If Not boolRoboRunning = True Then
                 decDir1andDir2difference = Format(lngDir1MB - lngDir2MB, "0.00")
@@ -632,7 +632,7 @@ Partial Public Class Main
             ' Despite its name this is the change in destination KB since the last tick. A nonzero
             ' value means the destination changed.
             dectimeelapsed = CDec(Format(decKbpsCurrent - decKbpsPrevious, "0.00"))
-            If Not Convert.ToDouble(dectimeelapsed) = "0.00" Then ' CANT DIV ZERO ( problems with saying KB/S some times cause of the 0 sec)
+            If Not dectimeelapsed = 0 Then ' CANT DIV ZERO ( problems with saying KB/S some times cause of the 0 sec)
                 Dim decsecs As Decimal = Convert.ToDecimal(secondsTotalString)
                 Dim lngDir2MBtemp As Decimal = Format(lngDir2MB, "0.00")
                 ' This is an average since start_Time, not an instantaneous rate. Example: 300.00
@@ -644,7 +644,7 @@ Partial Public Class Main
             End If
             ' The previous reading is kept only when the current one is nonzero, so a reset to 0
             ' does not erase the last real size.
-            If Not decKbpsCurrent = CDec(0) Then
+            If Not decKbpsCurrent = 0 Then
                 decKbpsPrevious = decKbpsCurrent
             End If
         Catch ex As Exception

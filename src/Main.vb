@@ -67,14 +67,14 @@ Partial Public Class Main
                     ' after it raises an error that is caught and shown below.
                     If values.Length > 1 Then
                         If values(1) = "-s" Then
-                            Me.lblSource.Text = values(2).ToString
-                            ModuleMain.strSource = values(2).ToString
+                            Me.lblSource.Text = values(2)
+                            ModuleMain.strSource = values(2)
                             FSWSource.Path = ModuleMain.strSource
                             ModuleMain.boolSource = True
                             If BWDirSize.IsBusy = False Then BWDirSize.RunWorkerAsync()
                         ElseIf values(1) = "-d" Then
-                            Me.lblDestination.Text = values(2).ToString
-                            ModuleMain.strDest = values(2).ToString
+                            Me.lblDestination.Text = values(2)
+                            ModuleMain.strDest = values(2)
                             FSWDest.Path = ModuleMain.strDest
                             ModuleMain.boolDest = True
                             If BWDirSize2.IsBusy = False Then BWDirSize2.RunWorkerAsync()
@@ -91,7 +91,7 @@ Partial Public Class Main
         Catch ex As Exception
         End Try
         lblSource.Select()
-        GBMain.Text = String.Format("Version " & My.Application.Info.Version.ToString)
+        GBMain.Text = "Version " & My.Application.Info.Version.ToString
         lblFileName.Text = ""
         lblDifPercentage.Text = ""
         lblDirDiff.Text = ""
