@@ -521,9 +521,7 @@ Partial Public Class Main
     ''' </summary>
     Private Function DirectorySize(ByVal sPath As String, ByVal bRecursive As Boolean, strDir1or2 As String) As Long
         Dim lngThisDirSize As Long = 0
-        Dim lngSubDirCount As Long = 0
         Dim strPercentage As String
-        Dim intPercentage As Integer
         'Calculate size of source dir 1 which is required for folder comparision later.
         Try
             If strDir1or2 = "SOURCE" Then
@@ -537,7 +535,6 @@ Partial Public Class Main
                     ' Destination size over source size: 512 KB against 1024 KB gives 0.5, shown
                     ' as 50 percent.
                     strPercentage = FormatPercent(decDir2 / decDir1, -1)
-                    intPercentage = Format(decDir2 / decDir1 * 100, "0")
                     SetText_lblDifPercentage(strPercentage)
                 End If
             End If
@@ -557,7 +554,6 @@ Partial Public Class Main
                         ' Each subfolder call adds its own files to lngSizeofSource, so the add
                         ' above counts only this folder's files and no byte is counted twice.
                         lngThisDirSize += DirectorySize(diSubdir.FullName, True, strDir1or2)
-                        lngSubDirCount = lngSubDirCount + 1
                     Next
                 End If
             End With

@@ -76,7 +76,6 @@ Partial Public Class Main
 
         '  'Returns the size, in bytes, of all files in a directory.
         '  ' ie: 3  file size 658 * 3 would == 1974 bytes.
-        Dim lDir As Long = 0            'for amount of folders
         Dim lsize As Long = 0
         ' Reset on every recursive call, so after a scan it holds the time the last folder was
         ' entered.
@@ -95,9 +94,6 @@ Partial Public Class Main
                 ' lblDifPercentage against the exact text "100.00%", so this format and the check
                 ' must change together.
                 Dim strDifPercentage As String = FormatPercent(decDir2 / decDir1)
-                ' Format returns a String that is converted implicitly to Integer. Example: 512 /
-                ' 2048 * 100 gives "25".
-                Dim strDirPercentage As Integer = Format(decDir2 / decDir1 * 100, "0")  ' lngDir2MB / lngDir1MB
                 SetText_lblDirSize2(lngDir2KB & " KB   " & Format(lngDir2MB, "0.00") & " MB   " & Format(lngDir2GB, "0.0000") & " GB")
                 SetText_lblDirDiff((decDir1 - decDir2) & " KB   " & Format(lngDir1MB - lngDir2MB, "0.00") & " MB   " & Format(lngDir1GB - lngDir2GB, "0.0000") & " GB")
                 SetText_lblDifPercentage(strDifPercentage)
@@ -131,7 +127,6 @@ Partial Public Class Main
             If bRecursive Then
                 For Each oDir In dir.GetDirectories
                     lsize = lsize + DirectorySize2(oDir.FullName, True, strDir1or2)
-                    lDir = lDir + 1
                 Next
             End If
         Catch exE As FileNotFoundException
@@ -255,7 +250,6 @@ Partial Public Class Main
     Private Sub FSWDest_created(ByVal sender As Object, ByVal e As System.IO.FileSystemEventArgs) Handles FSWDest.Created
         ' Just doing some filelist array stuff...
         Dim strTempFile As String = e.FullPath
-        Dim strFileName As String = e.Name
 
         SetText_lblFileName(strTempFile)
         FileListArray(strTempFile)
