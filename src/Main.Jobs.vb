@@ -286,18 +286,18 @@ Partial Public Class Main
             Using objReader As New Microsoft.VisualBasic.FileIO.TextFieldParser("c:\temp\RoboCopRoboCopy\pid.ini")
                 Dim strLine As String()
                 Dim strLine2 As String
-                Dim strDir As String
+                Dim strPID As String
                 objReader.TextFieldType = FileIO.FieldType.Delimited
                 objReader.SetDelimiters("=")
                 While Not objReader.EndOfData                   'Until the end of the INI, continue.
                     strLine = objReader.ReadFields()            'Grab each line
                     For Each strLine2 In strLine                'Grab each of the 2 items in the line.
                         If strLine2 = "PID" Then
-                            For Each strDir In strLine
+                            For Each strPID In strLine
                                 ' The text is converted implicitly to the type of intPIDKill. A
                                 ' value that is not a number throws, and the Catch below swallows
                                 ' it.
-                                If strDir <> "PID" Then intPIDKill = strDir
+                                If strPID <> "PID" Then intPIDKill = strPID
                             Next
                         End If
                     Next

@@ -363,13 +363,13 @@ Partial Public Class Main
             If Not strDest Is Nothing Then
                 ' set and declare percentage stuff
                 Dim strDifPercentage As String = FormatPercent(decDir2 / decDir1)
-                Dim strDirPercentage As Integer = Format(decDir2 / decDir1 * 100, "0")
+                Dim intDirPercentage As Integer = Format(decDir2 / decDir1 * 100, "0")
                 SetText_lblDirDiff((decDir1 - decDir2) & " KB   " & Format(lngDir1MB - lngDir2MB, "0.00") & " MB   " & Format(lngDir1GB - lngDir2GB, "0.0000") & " GB")
                 SetText_lblDifPercentage(strDifPercentage)
                 Try
                     ' ProgressBar.Value throws ArgumentOutOfRangeException above Maximum. This
                     ' happens when the destination is larger than the source, and it is swallowed.
-                    StepPB(strDirPercentage)
+                    StepPB(intDirPercentage)
 
                 Catch ex As Exception
 
@@ -418,7 +418,7 @@ Partial Public Class Main
     Private Sub BWDirSize2_WorkCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BWDirSize2.RunWorkerCompleted
         Try
             Dim strDifPercentage As String = FormatPercent(decDir2 / decDir1)
-            Dim strDirPercentage As Integer = Format(decDir2 / decDir1 * 100, "0")
+            Dim intDirPercentage As Integer = Format(decDir2 / decDir1 * 100, "0")
 
             SetText_lblDirSize2(lngDir2KB & " KB   " & Format(lngDir2MB, "0.00") & " MB   " & Format(lngDir2GB, "0.0000") & " GB")
             SetText_lblDirDiff((decDir1 - decDir2) & " KB   " & Format(lngDir1MB - lngDir2MB, "0.00") & " MB   " & Format(lngDir1GB - lngDir2GB, "0.0000") & " GB")
@@ -427,7 +427,7 @@ Partial Public Class Main
                 decDir1andDir2difference = Format(lngDir1MB - lngDir2MB, "0.00")
             End If
             Try
-                StepPB(strDirPercentage)
+                StepPB(intDirPercentage)
 
             Catch ex As Exception
 
@@ -617,16 +617,16 @@ Partial Public Class Main
 
         ' Constantly calculating Kb/s
 
-        Dim dectimeelapsed As Decimal
+        Dim decKbpsChange As Decimal
         Try
             Dim timeTotal As TimeSpan = Now.Subtract(start_Time) ' The elapsed time as a TimeSpan value.
 
             Dim secondsTotalString As String = timeTotal.TotalSeconds.ToString("0")   ' elapsed seconds as a whole number string
 
-            ' Despite its name this is the change in destination KB since the last tick. A nonzero
-            ' value means the destination changed.
-            dectimeelapsed = CDec(Format(decKbpsCurrent - decKbpsPrevious, "0.00"))
-            If Not dectimeelapsed = 0 Then ' CANT DIV ZERO ( problems with saying KB/S some times cause of the 0 sec)
+            ' The change in destination KB since the last tick. A nonzero value means the
+            ' destination changed.
+            decKbpsChange = CDec(Format(decKbpsCurrent - decKbpsPrevious, "0.00"))
+            If Not decKbpsChange = 0 Then ' CANT DIV ZERO ( problems with saying KB/S some times cause of the 0 sec)
                 Dim decsecs As Decimal = Convert.ToDecimal(secondsTotalString)
                 Dim lngDir2MBtemp As Decimal = Format(lngDir2MB, "0.00")
                 ' This is an average since start_Time, not an instantaneous rate. Example: 300.00

@@ -99,18 +99,18 @@ Partial Public Class Main
         lblEta.Text = ""
         ModuleMain.intAFC = 0
     End Sub
-    Private Sub FormClosing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles MyBase.FormClosing
-        Dim bool As Boolean = False
+    Private Sub Main_FormClosing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles MyBase.FormClosing
+        Dim boolRunning As Boolean = False
 
         ' Any job started from this window that is still running blocks the quiet close. Only the
         ' first intP process slots are checked.
         For i As Integer = 0 To intP - 1
             If proc(i).HasExited Then
             Else
-                bool = True
+                boolRunning = True
             End If
         Next
-        If Not bool Then
+        If Not boolRunning Then
             Try
                 ' Job scripts are deleted only when no job is still running, because a running
                 ' script may still be reading its own file.
