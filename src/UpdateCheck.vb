@@ -106,7 +106,7 @@ Public Class UpdateCheck
                         Try
                             Dim theUrl As String = ("http://updates.example/robocop-robocopy.html")
                             'start the web page
-                            Shell("explorer.exe " & theUrl, 1)
+                            Shell("explorer.exe " & theUrl, AppWinStyle.NormalFocus)
                             Me.Close()
                         Catch ex As Exception
                             SetText_lblStatus(My.Computer.Clock.LocalTime & " - ERROR - Failed to connect.") 'set the status of the check
